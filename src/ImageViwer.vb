@@ -396,6 +396,7 @@ Public Class ImageViwer
         Else
             targetList = m_strImageFileList
         End If
+        m_iIndex = 0
         If Not showImage(targetList(0)) Then
             ViewNextImage()
         End If
