@@ -728,6 +728,10 @@ Public Class ImageViwer
             Case Keys.Back
                 ExecuteAction(My.Settings.KeyConfigBackSpace)
                 e.IsInputKey = True
+            Case Keys.PageUp
+                ExecuteAction(My.Settings.KeyConfigPageUp)
+            Case Keys.PageDown
+                ExecuteAction(My.Settings.KeyConfigPageDown)
             Case Keys.Escape
                 ExecuteAction(My.Settings.KeyConfigEsc)
 
