@@ -71,7 +71,7 @@ Public Class AppTests
     Public Sub EveryOfferedActionActs()
         OnUiThread(Sub()
                        Dim dir As String = MakeImages()
-                       Dim second As String = Directory.GetFiles(dir, Order(dir)(1) & ".*")(0)
+                       Dim second As String = FileOf(dir, Order(dir)(1))
                        Dim slots As String() = Enumerable.Range(1, 5).Select(Function(i) NewFolder()).ToArray()
                        Dim offered As Object() = New DirSetting().lstPlus.Items.Cast(Of Object).ToArray()
                        For Each action As String In offered.Skip(1)

@@ -74,6 +74,11 @@ Friend Module Harness
         Return Directory.GetFiles(dir).Select(Function(f) Path.GetFileNameWithoutExtension(f)).Where(Function(n) n <> "e").ToArray()
     End Function
 
+    ''' <summary>The path of the image of that name in a folder.</summary>
+    Function FileOf(ByVal dir As String, ByVal name As String) As String
+        Return Directory.GetFiles(dir, name & ".*")(0)
+    End Function
+
     ''' <summary>The name of the image the picture box shows, by its colour at the middle.</summary>
     Function Shown(ByVal viewer As ImageViwer) As String
         If viewer.PictureBox1.Image Is Nothing Then Return Nothing

@@ -33,7 +33,7 @@ Public Class SteppingTests
         OnUiThread(Sub()
                        Dim dir As String = MakeImages()
                        Dim names As String() = Order(dir)
-                       Dim viewer As ImageViwer = Start(New String() {Directory.GetFiles(dir, names(3) & ".*")(0)})
+                       Dim viewer As ImageViwer = Start(New String() {FileOf(dir, names(3))})
                        viewer.最初から再生ToolStripMenuItem.PerformClick()
                        viewer.次のファイルSpaceToolStripMenuItem.PerformClick()
                        Assert.Equal(names(1), Shown(viewer))
@@ -51,7 +51,7 @@ Public Class SteppingTests
                        viewer.次のファイルSpaceToolStripMenuItem.PerformClick()
                        Assert.Equal(names(1), Shown(viewer))
 
-                       viewer = Start(New String() {Directory.GetFiles(dir, names(3) & ".*")(0)})
+                       viewer = Start(New String() {FileOf(dir, names(3))})
                        viewer.次のファイルSpaceToolStripMenuItem.PerformClick()
                        viewer.次のファイルSpaceToolStripMenuItem.PerformClick()
                        Assert.Equal(names(3), Shown(viewer))
