@@ -73,7 +73,10 @@ Public Class AppTests
                        Dim dir As String = MakeImages()
                        Dim second As String = FileOf(dir, Order(dir)(1))
                        Dim slots As String() = Enumerable.Range(1, 5).Select(Function(i) NewFolder()).ToArray()
-                       Dim offered As Object() = New DirSetting().lstPlus.Items.Cast(Of Object).ToArray()
+                       Dim offered As Object()
+                       Using options As New DirSetting()
+                           offered = options.lstPlus.Items.Cast(Of Object).ToArray()
+                       End Using
                        For Each action As String In offered.Skip(1)
                            Settings.Reset()
                            Settings.IsRepeat = True
