@@ -488,11 +488,13 @@ Public Class ImageViwer
     Private Function showImage(ByVal strImageFilePath As String) As Boolean
         Me.LabelMsg.Visible = False
         Try
-            Dim fs As New System.IO.FileStream(strImageFilePath, _
-                                               System.IO.FileMode.Open, _
-                                               System.IO.FileAccess.Read)
+            ' The file is read whole into memory: GDI+ reads the stream for as long as the image
+            ' lives (frames of a gif or tiff), and the file itself stays free to be moved.
+            Dim fs As New System.IO.MemoryStream(System.IO.File.ReadAllBytes(strImageFilePath))
 
+            Dim oldImage As System.Drawing.Image = PictureBox1.Image
             PictureBox1.Image = System.Drawing.Image.FromStream(fs)
+            If oldImage IsNot Nothing Then oldImage.Dispose()
 
             ' Every image is shown turned by the current angle, not by its own rotation.
             Select Case m_iNowAngle
@@ -503,7 +505,6 @@ Public Class ImageViwer
                 Case ImageAngle.Angle270
                     PictureBox1.Image.RotateFlip(Drawing.RotateFlipType.Rotate270FlipNone)
             End Select
-            fs.Close()
             Me.Activate()
             ChangeMenu(True)
             Return True

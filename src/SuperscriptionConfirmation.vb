@@ -28,12 +28,12 @@ Public Class SuperscriptionConfirmation
     ''' </summary>
     Private Sub SuperscriptionConfirmation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim oFI As FileInfo
-        Dim fs As FileStream = New FileStream(m_strOldFileName, FileMode.Open, FileAccess.Read)
+        ' Each file is read whole into memory, which the image keeps for as long as it is painted,
+        ' so neither file stays open, even when it is not an image.
+        Dim fs As Stream = New MemoryStream(File.ReadAllBytes(m_strOldFileName))
         Me.PictureBoxOld.Image = System.Drawing.Image.FromStream(fs)
-        fs.Close()
-        fs = New FileStream(m_strNewFileName, FileMode.Open, FileAccess.Read)
+        fs = New MemoryStream(File.ReadAllBytes(m_strNewFileName))
         Me.PictureBoxNew.Image = System.Drawing.Image.FromStream(fs)
-        fs.Close()
         fs = Nothing
 
         Me.LabelFileName.Text = Path.GetFileName(m_strOldFileName)
