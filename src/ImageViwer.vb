@@ -188,6 +188,7 @@ Public Class ImageViwer
             My.Settings.BaseDir = m_strBaseDir
             If m_strImageFileList.Count = 0 Then
                 ShowImageError()
+                folderDialog.Dispose()
                 Exit Sub
             End If
             ViewFirstImage()
@@ -356,11 +357,15 @@ Public Class ImageViwer
                         Else
                             Exit Sub
                         End If
+                        ' The dialog has already asked before an existing file is replaced.
+                        If Not IsCopy AndAlso String.Compare(Path.GetFullPath(strTargetFileName), Path.GetFullPath(strOrgFileName), True) <> 0 Then
+                            File.Delete(strTargetFileName)
+                        End If
                     ' On overwrite, a move deletes the existing target first, because File.Move
-                    ' does not replace an existing file. A copy overwrites through the True
-                    ' argument.
+                    ' does not replace an existing file, unless the target is the shown file
+                    ' itself. A copy overwrites through the True argument.
                     Case Windows.Forms.DialogResult.OK
-                        If Not IsCopy Then
+                        If Not IsCopy AndAlso String.Compare(Path.GetFullPath(strTargetFileName), Path.GetFullPath(strOrgFileName), True) <> 0 Then
                             File.Delete(strTargetFileName)
                         End If
 

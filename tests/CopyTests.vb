@@ -26,12 +26,34 @@ Public Class CopyTests
                        Dim moved As Byte() = File.ReadAllBytes(Path.Combine(dir, "a.png"))
                        Settings.MoveDir2 = Path.GetDirectoryName(target)
                        Settings.IsCopy2 = False
+                       Settings.MoveDir3 = dir
+                       Settings.IsCopy3 = False
                        Dim viewer As ImageViwer = Start(New String() {dir})
+                       WhenDialog(Sub(confirm) ClickButton(confirm, "上書き保存"))
+                       Press(viewer, Keys.D3)
+                       Assert.Equal(moved, File.ReadAllBytes(Path.Combine(dir, "a.png")))
+
                        WhenDialog(Sub(confirm) ClickButton(confirm, "上書き保存"))
                        Press(viewer, Keys.D2)
                        Assert.False(File.Exists(Path.Combine(dir, "a.png")))
                        Assert.Equal(moved, File.ReadAllBytes(target))
                        Assert.Equal("move succeeded", viewer.LabelMsg.Text)
+
+                       ' Saved under another name that is taken, once the save dialog has asked.
+                       SaveImage(Path.Combine(dir, "a.png"), Color.Red, Imaging.ImageFormat.Png)
+                       Dim other As String = Path.Combine(Settings.MoveDir2, "b.png")
+                       SaveImage(other, Color.Blue, Imaging.ImageFormat.Png)
+                       WhenDialog(Sub(confirm)
+                                      WhenDialog(Sub(save)
+                                                     save.Controls.OfType(Of ComboBox).First(Function(c) c.Text = "a.png").Text = "b.png"
+                                                     WhenDialog(Sub(ask) ClickButton(ask, "OK"))
+                                                     save.BeginInvoke(New Action(Sub() ClickButton(save, "Save")))
+                                                 End Sub)
+                                      ClickButton(confirm, "名前をつけて保存")
+                                  End Sub)
+                       Press(viewer, Keys.D2)
+                       Assert.False(File.Exists(Path.Combine(dir, "a.png")))
+                       Assert.Equal(moved, File.ReadAllBytes(other))
                    End Sub)
     End Sub
 
