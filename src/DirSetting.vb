@@ -112,27 +112,32 @@ Public Class DirSetting
         ' A disabled bind button means either that the extension was already bound when the dialog
         ' loaded or that its button was clicked. In both cases the keys are written again here, so
         ' already-bound extensions are rewritten on every OK.
-        If Me.btnBind_jpg.Enabled = False Then
-            'Bind
-            BindExcutable(".jpg")
+        Try
+            If Me.btnBind_jpg.Enabled = False Then
+                'Bind
+                BindExcutable(".jpg")
 
-        End If
-        If Me.btnBind_gif.Enabled = False Then
-            'Bind
-            BindExcutable(".gif")
-        End If
-        If Me.btnBind_png.Enabled = False Then
-            'Bind
-            BindExcutable(".png")
-        End If
-        If Me.btnBind_bmp.Enabled = False Then
-            'Bind
-            BindExcutable(".bmp")
-        End If
-        If Me.btnBind_ico.Enabled = False Then
-            'Bind
-            BindExcutable(".ico")
-        End If
+            End If
+            If Me.btnBind_gif.Enabled = False Then
+                'Bind
+                BindExcutable(".gif")
+            End If
+            If Me.btnBind_png.Enabled = False Then
+                'Bind
+                BindExcutable(".png")
+            End If
+            If Me.btnBind_bmp.Enabled = False Then
+                'Bind
+                BindExcutable(".bmp")
+            End If
+            If Me.btnBind_ico.Enabled = False Then
+                'Bind
+                BindExcutable(".ico")
+            End If
+        Catch ex As Exception
+            ' A registry key that may not be written, as for a user who is no administrator.
+            MessageBox.Show(ex.Message)
+        End Try
 
         Me.Close()
     End Sub
@@ -266,7 +271,14 @@ Public Class DirSetting
     ''' </summary>
     Public Shared Function FindAssociatedExecutableFile(ByVal extName As String, ByVal extra As String) As String
         'Open the key of the file extension
-        Dim reg As RegistryKey = Registry.ClassesRoot.OpenSubKey(extName)
+        Dim reg As RegistryKey
+        Try
+            reg = Registry.ClassesRoot.OpenSubKey(extName)
+        Catch ex As Exception
+            ' Mono's registry throws here when the user may not create the folder it keeps
+            ' HKEY_CLASSES_ROOT in; nothing is bound then.
+            Return String.Empty
+        End Try
         If reg Is Nothing Then Return String.Empty
         'Get the file type
         Dim sFileType As String = CStr(reg.GetValue(""))
@@ -307,7 +319,7 @@ Public Class DirSetting
 
         Dim regExtension As RegistryKey
         ' Keys are created under HKEY_CLASSES_ROOT, and CreateSubKey throws when the process may
-        ' not write there. Nothing in this class catches that exception.
+        ' not write there. OK_Button_Click catches that exception and shows its message.
         regExtension = Registry.ClassesRoot.CreateSubKey(strExtension)
         ' The extension key holds only the file type name. The command is looked up under that
         ' type name, so this must be written for FindAssociatedExecutableFile to find it.
@@ -319,9 +331,11 @@ Public Class DirSetting
         ' them rewrites the same open command for all.
         regType = Registry.ClassesRoot.CreateSubKey(strFileType)
         regType.SetValue("", sName)
-        regType = regType.CreateSubKey("shell\" & strAction)
+        regType.Close()
+        regType = Registry.ClassesRoot.CreateSubKey(strFileType & "\shell\" & strAction)
         regType.SetValue("", friendlyName)
-        regType = regType.CreateSubKey("command")
+        regType.Close()
+        regType = Registry.ClassesRoot.CreateSubKey(strFileType & "\shell\" & strAction & "\command")
         regType.SetValue("", strCommand)
         regType.Close()
 

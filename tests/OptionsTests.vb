@@ -116,6 +116,22 @@ Public Class OptionsTests
                                            End Sub)
                        Assert.False(pngEnabled)
                        Assert.True(gifEnabled)
+
+                       ' A key that may not be written is reported, and the dialog still closes.
+                       Dim blocked As String = Path.Combine(Environment.GetEnvironmentVariable("MONO_REGISTRY_PATH"), "ClassesRoot", ".gif")
+                       File.WriteAllText(blocked, "")
+                       Dim message As String = Nothing
+                       WithOptions(viewer, Sub(options)
+                                               options.btnBind_gif.PerformClick()
+                                               WhenDialog(Sub(box)
+                                                              message = MessageText(box)
+                                                              box.Close()
+                                                          End Sub)
+                                               ClickButton(options, "OK")
+                                           End Sub)
+                       File.Delete(blocked)
+                       Assert.Contains(".gif", message)
+                       Assert.Empty(Application.OpenForms.OfType(Of DirSetting))
                    End Sub)
     End Sub
 
