@@ -357,19 +357,14 @@ Public Class ImageViwer
                         Else
                             Exit Sub
                         End If
-                        ' The dialog has already asked before an existing file is replaced.
-                        If Not IsCopy AndAlso String.Compare(Path.GetFullPath(strTargetFileName), Path.GetFullPath(strOrgFileName), True) <> 0 Then
-                            File.Delete(strTargetFileName)
-                        End If
-                    ' On overwrite, a move deletes the existing target first, because File.Move
-                    ' does not replace an existing file, unless the target is the shown file
-                    ' itself. A copy overwrites through the True argument.
                     Case Windows.Forms.DialogResult.OK
-                        If Not IsCopy AndAlso String.Compare(Path.GetFullPath(strTargetFileName), Path.GetFullPath(strOrgFileName), True) <> 0 Then
-                            File.Delete(strTargetFileName)
-                        End If
-
                 End Select
+                ' On overwrite, confirmed here or by the save dialog, a move deletes the existing
+                ' target first, because File.Move does not replace an existing file, unless the
+                ' target is the shown file itself. A copy overwrites through the True argument.
+                If Not IsCopy AndAlso String.Compare(Path.GetFullPath(strTargetFileName), Path.GetFullPath(strOrgFileName), True) <> 0 Then
+                    File.Delete(strTargetFileName)
+                End If
             End If
 
             If IsCopy Then
