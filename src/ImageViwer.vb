@@ -658,7 +658,7 @@ Public Class ImageViwer
         Me.Height = Me.Height - 100
     End Sub
 
-    Private Sub 移動先ディレクトリ設定ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles コピー先ディレクトリ設定ToolStripMenuItem.Click
+    Private Sub コピー先ディレクトリ設定ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles コピー先ディレクトリ設定ToolStripMenuItem.Click
         DirSetting.ShowDialog()
     End Sub
 
@@ -674,7 +674,7 @@ Public Class ImageViwer
         End Select
     End Sub
 
-    Private Sub PictureBox1_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseWheel
+    Private Sub ImageViwer_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseWheel
         If 0 < e.Delta Then
             ' Exact equality, so Ctrl combined with another modifier falls through to the
             ' configured wheel action. A zero Delta counts as wheel down.
@@ -698,7 +698,7 @@ Public Class ImageViwer
     ''' focus navigation. Keys 1-5 on either row go to folder slots 1-5. Each slot's IsCopy setting
     ''' chooses copy or move.
     ''' </summary>
-    Private Sub Form1_PreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles Me.PreviewKeyDown
+    Private Sub ImageViwer_PreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles Me.PreviewKeyDown
         LabelMsg.Visible = False
         Select Case e.KeyCode
             Case Keys.Right
